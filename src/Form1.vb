@@ -18,6 +18,7 @@ Public Class Form1
         End If
         '==================================
         Size = New Size(螢幕亮.Width, 螢幕亮.Height)
+        CenterToScreen()
         造型視窗()
     End Sub
 
