@@ -60,7 +60,7 @@ Public Class Form1
         If Opacity >= 1 Then
             漸亮.Enabled = False
             '啟動自動關閉
-            自動關閉.Tag() = 1
+            自動關閉.Tag = 1
             自動關閉.Enabled = True
         End If
 
@@ -78,11 +78,11 @@ Private Shared Function SendMessage(ByVal hWnd As Integer, ByVal Msg As Integer,
     Private Sub 自動關閉_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles 自動關閉.Tick
         ' Tag goes "0", 1, 2; tick 1 shows the dark picture and the next, 250 ms later, turns the
         ' display off.
-        Select Case Val(自動關閉.Tag())
+        Select Case Val(自動關閉.Tag)
             Case 1
                 暗圖.BringToFront()
                 暗圖.Visible = True
-                自動關閉.Tag() = 2
+                自動關閉.Tag = 2
             ' lParam 2 asks for the display to power off, not low power.
             Case 2
 
