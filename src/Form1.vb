@@ -1,7 +1,6 @@
 Imports System.Runtime.InteropServices
 
 Public Class Form1
-    Inherits System.Windows.Forms.Form
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Opacity = 0.01 '造型視窗多含黑影
