@@ -38,12 +38,12 @@ Public Class Form1
         '現在,爲Body建一個位圖,將其繪製到位圖中:
         Dim 位圖 As New Bitmap(螢幕亮.Width, 螢幕亮.Height)
         Dim 畫布 As Graphics
-        畫布 = System.Drawing.Graphics.FromImage(位圖)
+        畫布 = Graphics.FromImage(位圖)
         '將Body後面的螢幕畫面複製到位圖中:
         畫布.CopyFromScreen(Me.Left + 寬距, Me.Top + 高距, 0, 0, 螢幕亮.Size)
         畫布.Dispose()
         ' 將位圖設定為Body的背景圖:
-        螢幕亮.BackgroundImage = New System.Drawing.Bitmap(位圖)
+        螢幕亮.BackgroundImage = New Bitmap(位圖)
         位圖.Dispose()
         ' 確定BODY是可見的,在窗口的最頂:
         螢幕亮.BringToFront()
