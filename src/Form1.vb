@@ -70,7 +70,7 @@ Public Class Form1
     Const WM_SYSCOMMAND = &H112
 
     <DllImport("user32.dll", EntryPoint:="SendMessage")> _
-Private Shared Function SendMessage(ByVal hWnd As Integer, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+    Private Shared Function SendMessage(ByVal hWnd As Integer, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
     End Function
 
 
@@ -82,10 +82,10 @@ Private Shared Function SendMessage(ByVal hWnd As Integer, ByVal Msg As Integer,
                 暗圖.BringToFront()
                 暗圖.Visible = True
                 自動關閉.Tag = 2
-            ' lParam 2 asks for the display to power off, not low power.
             Case 2
 
                 '現在關閉螢幕:
+                ' lParam 2 asks for the display to power off, not low power.
 
                 SendMessage(Handle.ToInt32(), WM_SYSCOMMAND, SC_MONITORPOWER, 2)
                 Me.Close()
